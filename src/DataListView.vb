@@ -4,7 +4,7 @@ Namespace XmlNet.VB
 
 	' A ListView that shows the first table of an XML document, filtered by a DataView row filter.
 	Public Class DataListView
-		Inherits System.Windows.Forms.ListView
+		Inherits ListView
 
 		Private tableView As DataView
 		Private filterText As String = ""

@@ -30,8 +30,7 @@ Public Class Form1Tests
 
 	<Fact>
 	Public Sub StartHidesTheFilterControls()
-		Assert.False(form.Controls("Filter").Visible)
-		Assert.False(form.Controls("button2").Visible)
+		Assert.False(form.Controls("Filter").Visible Or form.Controls("button2").Visible)
 	End Sub
 
 	<Fact>
@@ -40,8 +39,7 @@ Public Class Form1Tests
 		Assert.Equal(New String() {"Name", "Dept", "Salary"}, List().Columns.Cast(Of ColumnHeader)().Select(Function(c) c.Text))
 		Assert.Equal(New String() {"Alice Brown", "Bob Carter", "Carol Diaz", "Dan Evans"}, Names())
 		Assert.Equal("68000", List().Items(1).SubItems(2).Text)
-		Assert.True(form.Controls("Filter").Visible)
-		Assert.True(form.Controls("button2").Visible)
+		Assert.True(form.Controls("Filter").Visible And form.Controls("button2").Visible)
 	End Sub
 
 	<Fact>
